@@ -4,7 +4,7 @@ Imports Project_DaldeRio
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>The jobs through the program's own default instances (My.Forms) and My.Settings.</summary>
+''' <summary>What the program does, through its own default instances (My.Forms) and My.Settings.</summary>
 Public Class ChancesTests
     Implements IDisposable
 
